@@ -46,6 +46,7 @@ Public Class SkupinaPresun
             End If
         Next
         Form1.UložiToolStripMenuItem_Click()
+        Form1.tableLoad()
         Nastaveni.nacistZam()
         Me.Close()
     End Sub
