@@ -60,14 +60,16 @@ Public Class PlanovaniTests
     <Fact>
     Public Sub GroupNodeOpensNothing()
         Dim otevreno = False
-        My.Forms.Nastaveni.Show()
-        My.Forms.Nastaveni.TreeView1.SelectedNode = My.Forms.Nastaveni.TreeView1.Nodes(1)
-        My.Forms.Nastaveni.BeginInvoke(Sub()
+        Dim nastaveni = My.Forms.Nastaveni
+        nastaveni.Show()
+        nastaveni.TreeView1.SelectedNode = nastaveni.TreeView1.Nodes(1)
+        nastaveni.BeginInvoke(Sub()
             otevreno = My.Forms.SkupinaPresun.Visible
             My.Forms.SkupinaPresun.Close()
         End Sub)
-        My.Forms.Nastaveni.Button1.PerformClick()
+        nastaveni.Button1.PerformClick()
         Application.DoEvents()
         Assert.False(otevreno)
+        Assert.Equal(File.ReadAllText(vzor), File.ReadAllText("planovani.xml"))
     End Sub
 End Class
