@@ -3,9 +3,10 @@ Public Class SkupinaPresun
     ''' Holds the 32 column values (0 to 31) of the moved row between deleting it and inserting the
     ''' copy.
     ''' </summary>
-    Dim data(31) As String
+    Dim data(31) As Object
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         'Nová skupina z existujících skupin
+        If ComboBox1.SelectedItem Is Nothing Then Exit Sub
         Dim i As Integer
         Dim y As Integer
         Dim prazdnyRadek As DataRow
@@ -17,7 +18,7 @@ Public Class SkupinaPresun
             ' matching header is moved.
             If Form1.DataGridView1.Rows(i).HeaderCell.Value = Nastaveni.TreeView1.SelectedNode.Text Then
                 For y = 0 To 31
-                    data(y) = CStr(Form1.DataSet1.Tables(0).Rows(i).Item(y))
+                    data(y) = Form1.DataSet1.Tables(0).Rows(i).Item(y)
                 Next
                 Form1.DataSet1.Tables(0).Rows(i).Delete()
                 ' Saving and reloading here commits the deletion before the insert.

@@ -39,12 +39,19 @@ Public Class PlanovaniTests
 
     <Fact>
     Public Sub EmployeeMovesToOtherGroup()
+        mrizka.Rows(1).Cells(5).Value = DBNull.Value
         Dim nastaveni = My.Forms.Nastaveni
         nastaveni.Show()
         nastaveni.TreeView1.SelectedNode = nastaveni.TreeView1.Nodes(0).Nodes(0)
         nastaveni.BeginInvoke(Sub()
-            My.Forms.SkupinaPresun.ComboBox1.SelectedIndex = 1
-            My.Forms.SkupinaPresun.Button1.PerformClick()
+            Try
+                For Each i In {-1, 1}
+                    My.Forms.SkupinaPresun.ComboBox1.SelectedIndex = i
+                    My.Forms.SkupinaPresun.Button1.PerformClick()
+                Next
+            Finally
+                My.Forms.SkupinaPresun.Close()
+            End Try
         End Sub)
         nastaveni.Button1.PerformClick()
         Dim poradi = {"Směna A", "Svoboda", "Směna B", "Novák", "Dvořák", "Směna C"}
