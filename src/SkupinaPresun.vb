@@ -40,9 +40,8 @@ Public Class SkupinaPresun
                 For y = 0 To 31
                     Form1.DataSet1.Tables(0).Rows(i + 1).Item(y) = data(y)
                 Next
-                Dim addSubNode As New TreeNode
                 ' The combo index must follow the order of the top-level tree nodes.
-                addSubNode = Nastaveni.TreeView1.Nodes(ComboBox1.SelectedIndex).Nodes.Add(Label2.Text)
+                Nastaveni.TreeView1.Nodes(ComboBox1.SelectedIndex).Nodes.Add(Label2.Text)
                 Exit For
             End If
         Next
