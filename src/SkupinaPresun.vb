@@ -10,10 +10,10 @@ Public Class SkupinaPresun
         Dim i As Integer
         Dim y As Integer
         Dim prazdnyRadek As DataRow
-        Dim rr As Integer
-        rr = Form1.DataSet1.Tables(0).Rows.Count
+        Dim pocetRadku As Integer
+        pocetRadku = Form1.DataSet1.Tables(0).Rows.Count
         'smaze se puvodni skupina
-        For i = 0 To rr - 1
+        For i = 0 To pocetRadku - 1
             ' Grid row i and table row i are assumed to be the same record. Only the first
             ' matching header is moved.
             If Form1.DataGridView1.Rows(i).HeaderCell.Value = Nastaveni.TreeView1.SelectedNode.Text Then
@@ -31,7 +31,7 @@ Public Class SkupinaPresun
             End If
         Next
         prazdnyRadek = Form1.DataSet1.Tables(0).NewRow
-        For i = 0 To rr - 1
+        For i = 0 To pocetRadku - 1
             If Form1.DataGridView1.Rows(i).HeaderCell.Value = ComboBox1.SelectedItem Then
                 ' Places the copy directly below the chosen parent row.
                 Form1.DataSet1.Tables(0).Rows.InsertAt(prazdnyRadek, i + 1)
